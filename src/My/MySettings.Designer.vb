@@ -44,4 +44,14 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.RegTweak.My.MySettings
+            Get
+                Return Global.RegTweak.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
