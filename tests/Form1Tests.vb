@@ -14,32 +14,21 @@ Public Class Form1Tests
     <Fact>
     Public Sub OkStoresPickedLevelAsDwordAndEnds()
         Store(10)
-        Using program = Start()
-            Click("Minimal Logging")
-            Click("OK")
-            Assert.True(program.WaitForExit(30000))
-        End Using
+        StartAndClick("Minimal Logging", "OK")
         Assert.Equal(5, Stored())
     End Sub
 
     <Fact>
     Public Sub OkWithoutPickStoresLevelShownOnOpening()
         Store(Nothing)
-        Using program = Start()
-            Click("OK")
-            Assert.True(program.WaitForExit(30000))
-        End Using
+        StartAndClick("OK")
         Assert.Equal(0, Stored())
     End Sub
 
     <Fact>
     Public Sub CancelStoresNothingAndEnds()
         Store(10)
-        Using program = Start()
-            Click("Minimal Logging")
-            Click("Cancel")
-            Assert.True(program.WaitForExit(30000))
-        End Using
+        StartAndClick("Minimal Logging", "Cancel")
         Assert.Equal(10, Stored())
     End Sub
 
@@ -82,10 +71,18 @@ Public Class Form1Tests
         Application.DoEvents()
     End Function
 
-    ' The test host loads a shadow copy of RegTweak.exe: start the one built beside its config.
-    Private Shared Function Start() As Process
-        Return Process.Start(New ProcessStartInfo("mono", """" & New Uri(GetType(RegTweak.Form1).Assembly.CodeBase).LocalPath & """") With {.UseShellExecute = False})
-    End Function
+    ' Starts RegTweak.exe as the user would, clicks the controls named by their texts in turn,
+    ' and waits for the program to end. The test host loads a shadow copy of RegTweak.exe:
+    ' the one started is the one built beside its config.
+    Private Shared Sub StartAndClick(ByVal ParamArray texts() As String)
+        Dim exe = New Uri(GetType(RegTweak.Form1).Assembly.CodeBase).LocalPath
+        Using program = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
+            For Each text As String In texts
+                Click(text)
+            Next
+            Assert.True(program.WaitForExit(30000))
+        End Using
+    End Sub
 
     ' Under Mono each control is an X window named by its text: click it as a user would.
     Private Shared Sub Click(ByVal text As String)
